@@ -3,6 +3,7 @@ Public Class oTypeConversion
 
     Default Public Overridable ReadOnly Property StringToByteArray(ByVal sToConvert As String) As Byte()
         Get
+            _ByteArray = System.Text.Encoding.ASCII.GetBytes(sToConvert)
             Return _ByteArray
         End Get
     End Property
