@@ -13,7 +13,7 @@ Public Class PCDInfo
     Private Const MAX_PATH As Integer = 260
     Private Const S_OK As Short = 0
 
-    Private Declare Auto Function FindWindow Lib "user32" (ByVal lpClassName As String, ByVal lpWindowName As String) As IntPtr
+    Private Declare Auto Function FindWindow Lib "user32" (ByVal lpClassName As String, <MarshalAs(UnmanagedType.LPTStr)> ByVal lpWindowName As String) As IntPtr
 
     ''' <summary>
     ''' Filled once by the constructor and never refreshed, so a version run after construction
@@ -371,7 +371,7 @@ Public Class PCDInfo
                 End If
 
                 sModule = solist(i)
-                If sModule.StartsWith("PC-DMIS 2") Then
+                If sModule.StartsWith("PC-DMIS 2", StringComparison.OrdinalIgnoreCase) Then
                     'Check the icon path for module
 
                     Dim pKeyParent As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(registryNode & "\" & sModule, False)
