@@ -10,7 +10,7 @@ Public Class FreshDomain
     Inherits MarshalByRefObject
 
     ''' <summary>
-    ''' test is a Shared method; it gets a fresh folder for its files.
+    ''' test gets a fresh folder for its files.
     ''' </summary>
     Public Shared Sub Run(ByVal test As Action(Of String))
         Dim folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
