@@ -4,15 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 
-missing=()
-for package in mono-complete xvfb gcc libx11-dev; do
-    dpkg -s "$package" >/dev/null 2>&1 || missing+=("$package")
-done
-if [ ${#missing[@]} -gt 0 ]; then
-    apt-get update -qq
-    DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${missing[@]}" >/dev/null
-fi
-
+./install-packages
 dotnet build PCDInfo.sln -nologo -v q
 stubs/native/build
 export LD_LIBRARY_PATH="$PWD/stubs/native/lib${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
