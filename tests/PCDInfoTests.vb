@@ -60,8 +60,7 @@ Public Class PCDInfoTests
                 File.Delete(exes(0))
                 Dim other As String = Path.Combine(folder, "other.exe")
                 File.WriteAllText(other, "")
-                Dim uninstall As String = If(PCDInfo.Is64BitOS(), "SOFTWARE\Wow6432Node\Microsoft\Windows\CurrentVersion\Uninstall", "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall")
-                Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(uninstall & "\Other Program")
+                Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(Program.UninstallNode() & "\Other Program")
                     key.SetValue("DisplayIcon", other)
                 End Using
                 Dim info As New PCDInfo

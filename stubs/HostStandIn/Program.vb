@@ -36,19 +36,25 @@ Public Module Program
     End Function
 
     ''' <summary>
+    ''' The Uninstall node that the host's installer writes to and PCDInfo reads: a 64-bit process
+    ''' reads the Wow6432Node one.
+    ''' </summary>
+    Public Function UninstallNode() As String
+        If IntPtr.Size = 8 Then Return "SOFTWARE\Wow6432Node\Microsoft\Windows\CurrentVersion\Uninstall"
+        Return "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
+    End Function
+
+    ''' <summary>
     ''' Returns the paths of the executables written, in the order of the versions.
     ''' </summary>
     Public Function Install(ByVal folder As String, ByVal ParamArray versions() As String) As List(Of String)
         If String.IsNullOrEmpty(Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH")) Then
             Throw New InvalidOperationException("Set MONO_REGISTRY_PATH to the folder that the registry data goes to.")
         End If
-        Dim uninstall As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
-        If IntPtr.Size = 8 Then uninstall = "SOFTWARE\Wow6432Node\Microsoft\Windows\CurrentVersion\Uninstall"
-
         Dim executables As New List(Of String)
         For Each version As String In versions
             Dim exe As String = WriteExecutable(Path.Combine(Path.GetFullPath(folder), version), version)
-            Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(uninstall & "\PC-DMIS " & version)
+            Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(UninstallNode() & "\PC-DMIS " & version)
                 key.SetValue("DisplayIcon", """" & exe & """")
             End Using
             executables.Add(exe)
