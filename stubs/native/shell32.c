@@ -1,7 +1,8 @@
 /* Stand-in of shell32's special-folder calls for this machine, where there is no Windows. An item
  * identifier list is a page below 4 GiB that holds the folder's path, since the callers keep it
- * in a 32-bit Integer; CoTaskMemFree in libole32.so frees it. The folders are the ones that
- * Mono's Environment.GetFolderPath gives for the same CSIDLs. */
+ * in a 32-bit Integer: it is mapped at a low address given as a hint, and the call answers
+ * E_OUTOFMEMORY when the page lands at or above 4 GiB. CoTaskMemFree in libole32.so frees it.
+ * The folders are the ones that Mono's Environment.GetFolderPath gives for the same CSIDLs. */
 #define _GNU_SOURCE
 #include <pwd.h>
 #include <stdio.h>
@@ -15,6 +16,7 @@
 #define E_INVALIDARG ((int)0x80070057)
 #define E_OUTOFMEMORY ((int)0x8007000E)
 #define ID_LIST_SIZE 4096
+#define LOW_ADDRESS ((void *)0x10000000)
 #define MAX_PATH 260
 
 static const char *home(void)
@@ -46,9 +48,13 @@ int SHGetSpecialFolderLocation(int owner, int folder, int *id_list)
     default:
         return E_INVALIDARG;
     }
-    memory = mmap(NULL, ID_LIST_SIZE, PROT_READ | PROT_WRITE, MAP_PRIVATE | MAP_ANONYMOUS | MAP_32BIT, -1, 0);
+    memory = mmap(LOW_ADDRESS, ID_LIST_SIZE, PROT_READ | PROT_WRITE, MAP_PRIVATE | MAP_ANONYMOUS, -1, 0);
     if (memory == MAP_FAILED)
         return E_OUTOFMEMORY;
+    if ((unsigned long long)(size_t)memory >= 1ULL << 32) {
+        munmap(memory, ID_LIST_SIZE);
+        return E_OUTOFMEMORY;
+    }
     strcpy(memory, path);
     *id_list = (int)(unsigned int)(size_t)memory;
     return 0;
