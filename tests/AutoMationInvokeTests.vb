@@ -13,6 +13,9 @@ Public Class AutoMationInvokeTests
     Public Sub InvokePropertyForGet2ReadsAValueAndThrowsOnFailure()
         Dim list As New ArrayList(7)
         Assert.Equal(7, AutoMationInvoke.InvokePropertyForGet2(list, "Capacity"))
+        Assert.Equal(3, AutoMationInvoke.InvokePropertyForGet2("abc", "Length"))
+        Assert.Equal("x", AutoMationInvoke.InvokePropertyForGet2(New ArgumentException("x"), "Message"))
+        Assert.Equal(0, AutoMationInvoke.InvokePropertyForGet2(New Specialized.StringCollection, "Count"))
         Assert.ThrowsAny(Of Exception)(Function() AutoMationInvoke.InvokePropertyForGet2(list, "NoSuchProperty"))
         Assert.ThrowsAny(Of Exception)(Function() AutoMationInvoke.InvokePropertyForGet2(Nothing, "Capacity"))
     End Sub

@@ -39,8 +39,8 @@ Namespace Utility
 
             Dim valString As String
             For Each pInfo As System.Reflection.PropertyInfo In rObj.GetType.GetProperties
-                If pInfo.PropertyType.FullName = "System.String" Then
-                    valString = pInfo.GetValue(rObj, Nothing).ToString()
+                If pInfo.PropertyType.FullName = "System.String" AndAlso pInfo.GetIndexParameters().Length = 0 Then
+                    valString = CStr(pInfo.GetValue(rObj, Nothing))
                 End If
             Next
 
@@ -49,7 +49,7 @@ Namespace Utility
             Dim oBaseType As Type = rObj.GetType()
             Dim objTMethInfoArray() As System.Reflection.MethodInfo = oBaseType.GetMethods
 
-            objT.InvokeMember("Count", System.Reflection.BindingFlags.GetProperty, Nothing, rObj, Nothing)
+            InvokePropertyForGet(rObj, "Count")
             oBaseType.GetProperties()
             Dim atrb As TypeAttributes = objT.Attributes
             atrb.GetType()
