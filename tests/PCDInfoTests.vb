@@ -45,9 +45,9 @@ Public Class PCDInfoTests
     Public Sub GetTheFolderNameWithTheCustomizeFiles()
         FreshDomain.Run(
             Sub(folder)
-                Dim exes As List(Of String) = Program.Install(folder, "2009.1.0.0", "2010.8.0.0", "2011.2.0.0", "2013.7.0.0")
+                Dim exes As List(Of String) = Program.Install(folder, "2009.1.0.0", "2010.8.0.0", "2011.2.0.0", "2011.4.0.0", "2013.7.0.0")
                 Dim info As New PCDInfo
-                Assert.Equal({Path.GetDirectoryName(exes(0)) & "\" & Environment.UserName, "/app\WAI\PC-DMIS\2010 MR2", "/app\WAI\PC-DMIS\2011 MR2", "/app\WAI\PC-DMIS\2013 MR2"},
+                Assert.Equal({Path.GetDirectoryName(exes(0)) & "\" & Environment.UserName, "/app\WAI\PC-DMIS\2010 MR2", "/app\WAI\PC-DMIS\2011", "/app\WAI\PC-DMIS\2011 MR1", "/app\WAI\PC-DMIS\2013 MR2"},
                              exes.Select(Function(exe) info.GetTheFolderNameWithTheCustomizeFiles("/app", exe)))
             End Sub)
     End Sub
@@ -63,6 +63,7 @@ Public Class PCDInfoTests
                 Using key As RegistryKey = Registry.LocalMachine.CreateSubKey(Program.UninstallNode() & "\Other Program")
                     key.SetValue("DisplayIcon", other)
                 End Using
+                Registry.LocalMachine.CreateSubKey(Program.UninstallNode() & "\PC-DMIS 2000").Close()
                 Dim info As New PCDInfo
                 Assert.Equal(exes.Skip(1), info.AllInstalledValidPCDVersions().OrderBy(Function(exe) exe))
 

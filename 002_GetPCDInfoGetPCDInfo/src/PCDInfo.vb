@@ -7,9 +7,9 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Public Class PCDInfo
 
-    Private Declare Function SHGetPathFromIDList Lib "shell32" Alias "SHGetPathFromIDListA" (ByVal pidl As Integer, ByVal pszPath As String) As Integer
-    Private Declare Function SHGetSpecialFolderLocation Lib "shell32" (ByVal hwndOwner As Integer, ByVal nFolder As Integer, ByRef pidl As Integer) As Integer
-    Private Declare Sub CoTaskMemFree Lib "ole32" (ByVal pv_Renamed As Integer)
+    Private Declare Function SHGetPathFromIDList Lib "shell32" Alias "SHGetPathFromIDListA" (ByVal pidl As IntPtr, ByVal pszPath As String) As Integer
+    Private Declare Function SHGetSpecialFolderLocation Lib "shell32" (ByVal hwndOwner As IntPtr, ByVal nFolder As Integer, ByRef pidl As IntPtr) As Integer
+    Private Declare Sub CoTaskMemFree Lib "ole32" (ByVal pv_Renamed As IntPtr)
     Private Const MAX_PATH As Integer = 260
     Private Const S_OK As Short = 0
 
@@ -54,10 +54,12 @@ Public Class PCDInfo
                 Dim sCore As String
                 ' GetValue("") reads the key's default value.
                 sCore = pKey.GetValue("").ToString
+                pKey.Close()
                 Dim pKeyParent As Microsoft.Win32.RegistryKey
                 pKeyParent = My.Computer.Registry.ClassesRoot.OpenSubKey("CLSID\" & sCore & "\LocalServer32", False)
                 If pKeyParent IsNot Nothing Then
                     GetFullnameOfLasTExecutedPCDVersion = pKeyParent.GetValue("").ToString
+                    pKeyParent.Close()
                 End If
             End If
         Catch ex As Exception
@@ -74,11 +76,11 @@ Public Class PCDInfo
 
         Dim sPath As String = String.Empty
         Dim nSize As Integer
-        Dim pathIDL As Integer
+        Dim pathIDL As IntPtr
         GetSpecialFolderLocation = ""
 
         ' Retrieve the item identifier for the special folder.
-        If SHGetSpecialFolderLocation(curForm.Handle.ToInt32, CSIDL, pathIDL) = S_OK Then
+        If SHGetSpecialFolderLocation(curForm.Handle, CSIDL, pathIDL) = S_OK Then
 
             ' Create a buffer for the returned path.
             sPath = Space(MAX_PATH)
@@ -296,13 +298,13 @@ Public Class PCDInfo
 
             'Get version name
             Select Case pPCD.FileMinorPart
-                Case Is = 0
+                Case Is = 0, 1, 2
                     sPCDString = pPCD.FileMajorPart.ToString
-                Case Is = 1
+                Case Is = 3, 4, 5
                     sPCDString = pPCD.FileMajorPart.ToString & " MR1"
-                Case Is = 2
+                Case Is = 6, 7, 8
                     sPCDString = pPCD.FileMajorPart.ToString & " MR2"
-                Case Is = 3
+                Case Is = 9, 10, 11
                     sPCDString = pPCD.FileMajorPart.ToString & " MR3"
             End Select
             GetTheFolderNameWithTheCustomizeFiles = sDefaultPathForAppData & "\WAI\PC-DMIS\" & sPCDString
@@ -342,6 +344,7 @@ Public Class PCDInfo
 
             armach = My.Computer.Registry.LocalMachine.OpenSubKey(registryNode, False)
             solist = armach.GetSubKeyNames
+            armach.Close()
 
             If PGB IsNot Nothing Then
                 With PGB
@@ -375,17 +378,19 @@ Public Class PCDInfo
                     'Check the icon path for module
 
                     Dim pKeyParent As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(registryNode & "\" & sModule, False)
-                    ' A matching key without DisplayIcon makes ToString throw, which ends the
-                    ' whole scan in the Catch.
-                    Dim installNode As String = pKeyParent.GetValue("DisplayIcon").ToString
+                    ' A matching key without DisplayIcon gives an empty path, which is skipped.
+                    Dim installNode As String = pKeyParent.GetValue("DisplayIcon", "").ToString
+                    pKeyParent.Close()
                     ' Strips quotes and doubled backslashes, so "C:\\X\\a.exe" with quotes
                     ' becomes C:\X\a.exe.
                     installNode = installNode.Replace("""", "")
                     installNode = installNode.Replace("\\", "\")
 
-                    Dim pothInfo As New System.IO.FileInfo(installNode)
-                    If pothInfo IsNot Nothing Then
-                        If pothInfo.Exists Then _AllInstalledValidPCDVersions.Add(pothInfo.FullName)
+                    If installNode <> "" Then
+                        Dim pothInfo As New System.IO.FileInfo(installNode)
+                        If pothInfo IsNot Nothing Then
+                            If pothInfo.Exists Then _AllInstalledValidPCDVersions.Add(pothInfo.FullName)
+                        End If
                     End If
 
                 End If
@@ -424,10 +429,10 @@ Public Class PCDInfo
         Try
             If PGB IsNot Nothing Then
                 With PGB
-                    .Maximum = sValidPCDInstallFolders.Count - 1
+                    .Maximum = sValidPCDInstallFolders.Count
                     .Minimum = 1
                     .Value = 1
-                    .Step = 0
+                    .Step = 1
                     .Visible = True
                     .Parent.Refresh()
                 End With
