@@ -35,24 +35,16 @@ Namespace Utility
                 Throw New Exception("The object invoked is null.")
             End If
             Dim objT As System.Type = rObj.GetType()
-            Dim methodInfoArray() As System.Reflection.MethodInfo = objT.GetMethods
 
-            Dim valString As String
-            For Each pInfo As System.Reflection.PropertyInfo In rObj.GetType.GetProperties
+            ' Every String property without an index is read first, so an exception from their
+            ' getters reaches the caller too.
+            For Each pInfo As System.Reflection.PropertyInfo In objT.GetProperties
                 If pInfo.PropertyType.FullName = "System.String" AndAlso pInfo.GetIndexParameters().Length = 0 Then
-                    valString = CStr(pInfo.GetValue(rObj, Nothing))
+                    pInfo.GetValue(rObj, Nothing)
                 End If
             Next
 
-            objT.GetMethods()
-            objT.GetProperties()
-            Dim oBaseType As Type = rObj.GetType()
-            Dim objTMethInfoArray() As System.Reflection.MethodInfo = oBaseType.GetMethods
-
             InvokePropertyForGet(rObj, "Count")
-            oBaseType.GetProperties()
-            Dim atrb As TypeAttributes = objT.Attributes
-            atrb.GetType()
             Dim val As Object = objT.InvokeMember(proName, System.Reflection.BindingFlags.GetProperty, Nothing, rObj, Nothing)
             Return val
         End Function
@@ -89,12 +81,12 @@ Namespace Utility
                 Dim typeArray(-1) As System.Type
                 Return typeArray
             End If
-            Dim typeArray_2(paramsVals.Length - 1) As System.Type
+            Dim paramTypes(paramsVals.Length - 1) As System.Type
             For paramNum As Integer = 0 To paramsVals.Length - 1
                 ' Each element must be non-null, because its type is read from the value itself.
-                typeArray_2(paramNum) = paramsVals(paramNum).GetType
+                paramTypes(paramNum) = paramsVals(paramNum).GetType
             Next
-            Return typeArray_2
+            Return paramTypes
         End Function
 
     End Class
