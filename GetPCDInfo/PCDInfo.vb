@@ -9,7 +9,7 @@ Public Class PCDInfo
 
     Private Declare Function SHGetPathFromIDList Lib "shell32" Alias "SHGetPathFromIDListA" (ByVal pidl As IntPtr, ByVal pszPath As String) As Integer
     Private Declare Function SHGetSpecialFolderLocation Lib "shell32" (ByVal hwndOwner As IntPtr, ByVal nFolder As Integer, ByRef pidl As IntPtr) As Integer
-    Private Declare Sub CoTaskMemFree Lib "ole32" (ByVal pv_Renamed As IntPtr)
+    Private Declare Sub CoTaskMemFree Lib "ole32" (ByVal pv As IntPtr)
     Private Const MAX_PATH As Integer = 260
     Private Const S_OK As Short = 0
 
@@ -387,9 +387,9 @@ Public Class PCDInfo
                     installNode = installNode.Replace("\\", "\")
 
                     If installNode <> "" Then
-                        Dim pothInfo As New System.IO.FileInfo(installNode)
-                        If pothInfo IsNot Nothing Then
-                            If pothInfo.Exists Then _AllInstalledValidPCDVersions.Add(pothInfo.FullName)
+                        Dim pathInfo As New System.IO.FileInfo(installNode)
+                        If pathInfo IsNot Nothing Then
+                            If pathInfo.Exists Then _AllInstalledValidPCDVersions.Add(pathInfo.FullName)
                         End If
                     End If
 
